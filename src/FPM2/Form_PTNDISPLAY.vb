@@ -154,7 +154,7 @@ Public Class Form_PTNDISPLAY
 
     Private Sub radioButtonModeEraser_CheckedChanged(sender As Object, e As EventArgs) Handles radioButtonModeEraser.CheckedChanged
 
-        CFviImageView1.Display.OverlayPatternModify.MaskCursorMode = MaskCursorMode.Erase
+        CFviImageView1.Display.OverlayPatternModify.MaskCursorMode = MaskCursorMode.Eraser
 
     End Sub
 
