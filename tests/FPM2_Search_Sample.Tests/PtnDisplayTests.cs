@@ -20,6 +20,15 @@ public class PtnDisplayTests
         return pattern;
     }
 
+    static Form_PTNDISPLAY ViewDialog(CFviPattern pattern)
+    {
+        Form_PTNDISPLAY form = new Form_PTNDISPLAY();
+        form.Set_pattern(pattern);
+        form.Set_template(new CFviFPM2Template(pattern));
+        form.Mode_Pattern();
+        return form;
+    }
+
     static CFviGdiPoint[] Figures(CFviImageView view)
     {
         return view.Display.Overlays.SelectMany(o => o.Figures).Cast<CFviGdiPoint>().ToArray();
@@ -29,10 +38,7 @@ public class PtnDisplayTests
     public void TickedEdgeDisplayDrawsAGreenLinePerFeatureEdge()
     {
         CFviPattern pattern = StepPattern();
-        Form_PTNDISPLAY form = new Form_PTNDISPLAY();
-        form.Set_pattern(pattern);
-        form.Set_template(new CFviFPM2Template(pattern));
-        form.Mode_Pattern();
+        Form_PTNDISPLAY form = ViewDialog(pattern);
         CFviImageView view = Find<CFviImageView>(form, "cFviImageView1");
         CFviGdiPoint[] lines = null;
         double mag = 0;
@@ -61,11 +67,7 @@ public class PtnDisplayTests
     [Fact]
     public void EdgeDisplayIsClearedOnUntickAndOnClose()
     {
-        CFviPattern pattern = StepPattern();
-        Form_PTNDISPLAY form = new Form_PTNDISPLAY();
-        form.Set_pattern(pattern);
-        form.Set_template(new CFviFPM2Template(pattern));
-        form.Mode_Pattern();
+        Form_PTNDISPLAY form = ViewDialog(StepPattern());
         CFviImageView view = Find<CFviImageView>(form, "cFviImageView1");
         int[] counts = new int[3];
         Show(form, () =>
