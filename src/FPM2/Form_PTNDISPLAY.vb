@@ -222,6 +222,8 @@ Public Class Form_PTNDISPLAY
         checkBoxPtnEdgeDisplay.Checked = False
 
         overlayEdge.Figures.Clear()
+        ' Load adds the overlay again when the form is shown again.
+        CFviImageView1.Display.Overlays.Remove(overlayEdge)
 
         CFviImageView1.Refresh()
 

@@ -100,6 +100,8 @@ namespace FPM2_Search_Sample
             // Clear also covers the case where the box was already unchecked.
             checkBoxPtnEdgeDisplay.Checked = false;
             overlayEdge.Figures.Clear();
+            // Load adds the overlay again when the form is shown again.
+            cFviImageView1.Display.Overlays.Remove(overlayEdge);
             cFviImageView1.Refresh();
         }
         /// <summary>

@@ -10,11 +10,13 @@ Imports FVIL.GDI
 ''' </summary>
 Module Dialogs
 
-    ''' <summary>Shows the form modally, runs act once it is shown, then makes sure it closes.</summary>
+    ''' <summary>Shows the form modally, runs act once its modal loop runs (at every showing), then makes sure it closes.</summary>
     Sub Show(form As Form, act As Action)
 
         Dim failure As ExceptionDispatchInfo = Nothing
-        AddHandler form.Shown, Sub()
+        Dim timer As New Timer With {.Interval = 1}
+        AddHandler timer.Tick, Sub()
+                                   timer.Stop()
                                    Try
                                        act()
                                    Catch ex As Exception
@@ -22,6 +24,7 @@ Module Dialogs
                                    End Try
                                    form.Close()
                                End Sub
+        timer.Start()
         form.ShowDialog()
         If failure IsNot Nothing Then failure.Throw()
 

@@ -51,11 +51,11 @@ Public Class PtnDisplayTests
     End Sub
 
     <Fact>
-    Public Sub EdgeDisplayIsClearedOnUntickAndOnClose()
+    Public Sub EdgeDisplayIsClearedOnUntickAndOnClose_AndDrawnOnceWhenShownAgain()
 
         Dim form As FPM2.Form_PTNDISPLAY = ViewDialog(StepPattern())
         Dim view As CFviImageView = Find(Of CFviImageView)(form, "CFviImageView1")
-        Dim counts(2) As Integer
+        Dim counts(3) As Integer
         Show(form, Sub()
                        Dim edges As CheckBox = Find(Of CheckBox)(form, "checkBoxPtnEdgeDisplay")
                        edges.Checked = True
@@ -66,8 +66,12 @@ Public Class PtnDisplayTests
                        Find(Of Button)(form, "button_Cancel").PerformClick()
                        counts(2) = Figures(view).Length
                    End Sub)
+        Show(form, Sub()
+                       Find(Of CheckBox)(form, "checkBoxPtnEdgeDisplay").Checked = True
+                       counts(3) = Figures(view).Length
+                   End Sub)
 
-        Assert.Equal({0, 16, 0}, counts)
+        Assert.Equal({0, 16, 0, 16}, counts)
 
     End Sub
 

@@ -8,16 +8,19 @@ using FVIL.Data;
 /// <summary>Shows a dialog as its caller does and acts on its controls from inside its modal loop.</summary>
 static class Dialogs
 {
-    /// <summary>Shows the form modally, runs act once it is shown, then makes sure it closes.</summary>
+    /// <summary>Shows the form modally, runs act once its modal loop runs (at every showing), then makes sure it closes.</summary>
     public static void Show(Form form, Action act)
     {
         ExceptionDispatchInfo error = null;
-        form.Shown += (s, e) =>
+        Timer timer = new Timer { Interval = 1 };
+        timer.Tick += (s, e) =>
         {
+            timer.Stop();
             try { act(); }
             catch (Exception ex) { error = ExceptionDispatchInfo.Capture(ex); }
             form.Close();
         };
+        timer.Start();
         form.ShowDialog();
         if (error != null)
             error.Throw();

@@ -65,11 +65,11 @@ public class PtnDisplayTests
     }
 
     [Fact]
-    public void EdgeDisplayIsClearedOnUntickAndOnClose()
+    public void EdgeDisplayIsClearedOnUntickAndOnClose_AndDrawnOnceWhenShownAgain()
     {
         Form_PTNDISPLAY form = ViewDialog(StepPattern());
         CFviImageView view = Find<CFviImageView>(form, "cFviImageView1");
-        int[] counts = new int[3];
+        int[] counts = new int[4];
         Show(form, () =>
         {
             CheckBox edges = Find<CheckBox>(form, "checkBoxPtnEdgeDisplay");
@@ -81,7 +81,12 @@ public class PtnDisplayTests
             Find<Button>(form, "button_Cancel").PerformClick();
             counts[2] = Figures(view).Length;
         });
-        Assert.Equal(new[] { 0, 16, 0 }, counts);
+        Show(form, () =>
+        {
+            Find<CheckBox>(form, "checkBoxPtnEdgeDisplay").Checked = true;
+            counts[3] = Figures(view).Length;
+        });
+        Assert.Equal(new[] { 0, 16, 0, 16 }, counts);
     }
 
     [Theory]
