@@ -63,11 +63,11 @@ namespace FPM2_Search_Sample
             openFileDialog1.Filter = "iniファイル(*.ini;)|*.ini;";
             openFileDialog1.DefaultExt = "*.INI";
             // 開くダイアログを生成
-            this.openFileDialog1.ShowDialog();
+            DialogResult result = this.openFileDialog1.ShowDialog();
             // ファイル群のlengthが0より大きい場合
-            if (this.openFileDialog1.FileNames.Length >0)
+            if (result == DialogResult.OK && this.openFileDialog1.FileNames.Length >0)
             {
-                // The text box is only overwritten when the dialog holds a file name.
+                // The text box is only overwritten when a file was opened; Cancel leaves it as typed.
                 this.TextBoxPath.Text = this.openFileDialog1.FileName;
             }
         }

@@ -8,12 +8,12 @@ using static Dialogs;
 public class BrowseIniTests
 {
     [Fact]
-    public void BrowsedIniFileIsReturnedOnOk()
+    public void BrowsedIniFileIsReturnedOnOk_AndACancelledBrowseKeepsTheTypedPath()
     {
         string path = Path.Combine(Path.GetTempPath(), "camera.ini");
         File.WriteAllText(path, "");
         Form_BROWSEINI form = new Form_BROWSEINI();
-        string filter = null;
+        string typed = Path.Combine(Path.GetTempPath(), "other.ini"), filter = null, picked = null;
         Show(form, () =>
         {
             OnNextDialog(dialog =>
@@ -23,12 +23,17 @@ public class BrowseIniTests
                 dialog.Controls.OfType<Button>().First(b => b.Text == "Open").PerformClick();
             });
             Find<Button>(form, "ButtonBrowse").PerformClick();
+            picked = Find<TextBox>(form, "TextBoxPath").Text;
+            Find<TextBox>(form, "TextBoxPath").Text = typed;
+            OnNextDialog(dialog => dialog.Controls.OfType<Button>().First(b => b.Text == "Cancel").PerformClick());
+            Find<Button>(form, "ButtonBrowse").PerformClick();
             Find<Button>(form, "ButtonOK").PerformClick();
         });
         Assert.Contains("(*.ini;)", filter);
-        Assert.Equal(path, Find<TextBox>(form, "TextBoxPath").Text);
+        Assert.Equal(path, picked);
+        Assert.Equal(typed, Find<TextBox>(form, "TextBoxPath").Text);
         Assert.Equal(DialogResult.OK, form.DialogResult);
-        Assert.Equal(path, form.strIniFilePath);
+        Assert.Equal(typed, form.strIniFilePath);
         Assert.False(form.UseFileFlg);
     }
 
