@@ -12,15 +12,12 @@ static class Dialogs
     public static void Show(Form form, Action act)
     {
         ExceptionDispatchInfo error = null;
-        Timer timer = new Timer { Interval = 1 };
-        timer.Tick += (s, e) =>
+        OnNextDialog(shown =>
         {
-            timer.Stop();
             try { act(); }
             catch (Exception ex) { error = ExceptionDispatchInfo.Capture(ex); }
             form.Close();
-        };
-        timer.Start();
+        });
         form.ShowDialog();
         if (error != null)
             error.Throw();
