@@ -126,19 +126,15 @@ Public Class Form_PTNDISPLAY
         Select Case comboBoxPatternMag.SelectedIndex
             Case 0
                 CFviImageView1.Display.Magnification = 1.0
-                Exit Select
 
             Case 1
                 CFviImageView1.Display.Magnification = 2.0
-                Exit Select
 
             Case 2
                 CFviImageView1.Display.Magnification = 4.0
-                Exit Select
 
             Case Else
                 CFviImageView1.Display.Magnification = 1.0
-                Exit Select
 
         End Select
 
@@ -164,27 +160,21 @@ Public Class Form_PTNDISPLAY
         Select Case comboBoxCursorSize.SelectedIndex
             Case 0
                 CFviImageView1.Display.OverlayPatternModify.MaskCursorSize = New Size(1, 1)
-                Exit Select
 
             Case 1
                 CFviImageView1.Display.OverlayPatternModify.MaskCursorSize = New Size(3, 3)
-                Exit Select
 
             Case 2
                 CFviImageView1.Display.OverlayPatternModify.MaskCursorSize = New Size(5, 5)
-                Exit Select
 
             Case 3
                 CFviImageView1.Display.OverlayPatternModify.MaskCursorSize = New Size(7, 7)
-                Exit Select
 
             Case 4
                 CFviImageView1.Display.OverlayPatternModify.MaskCursorSize = New Size(11, 11)
-                Exit Select
 
             Case Else
                 CFviImageView1.Display.OverlayPatternModify.MaskCursorSize = New Size(1, 1)
-                Exit Select
 
         End Select
 
