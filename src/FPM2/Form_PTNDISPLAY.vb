@@ -91,13 +91,11 @@ Public Class Form_PTNDISPLAY
         ' toggling never stacks duplicates.
         If (checkBoxPtnEdgeDisplay.Checked) Then
 
-            Dim edges As New List(Of CFviEdgeData)
             ' Uses the template from Set_template. Without that call, it uses the empty template
             ' created with the form.
-            edges = template.GetFeatureEdges
-            For i As Integer = 0 To (edges.Count - 1) Step 1
-                Dim cEdge As CFviEdgeData
-                cEdge = edges(i)
+            Dim edges As List(Of CFviEdgeData) = template.GetFeatureEdges
+            For i As Integer = 0 To edges.Count - 1
+                Dim cEdge As CFviEdgeData = edges(i)
 
                 Dim figure As New CFviGdiPoint(cEdge.Position)
 
@@ -105,7 +103,7 @@ Public Class Form_PTNDISPLAY
                 ' position.
                 figure.Size = New Size(3, 1)
                 figure.Style = FigureStyle.Line
-                figure.Angle = edges(i).Angle
+                figure.Angle = cEdge.Angle
                 figure.Pen.Color = Color.FromArgb(0, 255, 0)
 
                 overlayEdge.Figures.Add(figure)

@@ -69,20 +69,19 @@ namespace FPM2_Search_Sample
             // エッジの表示
             if (checkBoxPtnEdgeDisplay.Checked)
             {
-                List<CFviEdgeData> fea = new List<CFviEdgeData>();
-                fea = template.GetFeatureEdges();
+                List<CFviEdgeData> edges = template.GetFeatureEdges();
 
                 // Each edge becomes a 3x1 green line rotated to the edge angle, centred on the
                 // edge position.
-                for (int i = 0; i < fea.Count; i++)
+                for (int i = 0; i < edges.Count; i++)
                 {
-                    CFviEdgeData ed = fea[i];
-                    CFviGdiPoint cpo = new CFviGdiPoint(ed.Position);
-                    cpo.Size = new Size(3, 1);
-                    cpo.Style = FigureStyle.Line;
-                    cpo.Angle = fea[i].Angle;
-                    cpo.Pen.Color = Color.FromArgb(0, 255, 0);
-                    overlayEdge.Figures.Add(cpo);
+                    CFviEdgeData edge = edges[i];
+                    CFviGdiPoint figure = new CFviGdiPoint(edge.Position);
+                    figure.Size = new Size(3, 1);
+                    figure.Style = FigureStyle.Line;
+                    figure.Angle = edge.Angle;
+                    figure.Pen.Color = Color.FromArgb(0, 255, 0);
+                    overlayEdge.Figures.Add(figure);
                 }
             }
             else
