@@ -35,7 +35,7 @@ namespace FPM2_Search_Sample
             // iniファイルパスを一時格納
             strIniFilePath = this.TextBoxPath.Text;
             // パスが記入or
-            if (((this.strIniFilePath.Length) > 0) || (this.checkBoxUseFile.Checked))
+            if (this.strIniFilePath.Length > 0 || this.checkBoxUseFile.Checked)
             {
                 // フォーム終了
                 this.DialogResult = DialogResult.OK;

@@ -104,8 +104,8 @@ namespace FPM2_Search_Sample
             if (this.m_flag)
             {
                 // 原点が移動していない場合
-                if (((this.m_point_X == this.cFviImageView1.Display.OverlayPatternRegist.CenterMark.X))
-                    &&(this.m_point_Y == this.cFviImageView1.Display.OverlayPatternRegist.CenterMark.Y))
+                if (this.m_point_X == this.cFviImageView1.Display.OverlayPatternRegist.CenterMark.X
+                    && this.m_point_Y == this.cFviImageView1.Display.OverlayPatternRegist.CenterMark.Y)
                 {
                     // 原点を置換
                     this.cFviImageView1.Display.OverlayPatternRegist.CenterMark.X = this.cFviImageView1.Display.OverlayPatternRegist.RegistRect.St.X;
